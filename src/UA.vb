@@ -94,7 +94,7 @@ Module UA
         Dim ga As New cUAMeasure
 
 
-        Dim blnConn As Boolean = False
+        Dim blnConn As Boolean = My.Computer.Network.IsAvailable
 
 
         ' Users on this domain are opted in without a prompt, and the stamp is rewritten on every

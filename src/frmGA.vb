@@ -30,13 +30,13 @@ Public Class frmGA
     ''' </summary>
     Private Sub cmbYes_Click(sender As Object, e As EventArgs) Handles cmbYes.Click
         UA.tempValue = "6"
-        Dispose()
+        Close()
     End Sub
 
 
     Private Sub cmbNo_Click(sender As Object, e As EventArgs) Handles cmbNo.Click
         UA.tempValue = "7"
-        Dispose()
+        Close()
     End Sub
 
     ''' <summary>

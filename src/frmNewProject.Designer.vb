@@ -167,7 +167,7 @@ Partial Class frmNewProject
         '
         Me.cmbGCS.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cmbGCS.FormattingEnabled = True
-        Me.cmbGCS.Items.AddRange(New Object() {"None", "OH83/2011-NF", "OH83/2011-SF"})
+        Me.cmbGCS.Items.AddRange(New Object() {"Undefined", "OH83/2011-NF", "OH83/2011-SF"})
         Me.cmbGCS.Location = New System.Drawing.Point(114, 96)
         Me.cmbGCS.Name = "cmbGCS"
         Me.cmbGCS.Size = New System.Drawing.Size(157, 21)

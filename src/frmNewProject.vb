@@ -1,5 +1,9 @@
 Public Class frmNewProject
 
+    ' The project folder and the PCF, as checkProjectFolder and checkPCFFile computed them for
+    ' CreateNewProject.
+    Dim stPIDPath As String
+    Dim stPCFPath As String
 
     Private Sub btnSelectData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectData.Click
         'Select the Project Data Downloads folder
@@ -39,7 +43,7 @@ Public Class frmNewProject
 
         MessageBox.Show("Projects should no longer be created for the ODOTcadd standards (Microstation SS4-10/PowerGEOPAK SS4-10). Please use the Create WorkSet app from the SOLRIMEX CONNECT Workspace!!!")
 
-        ' Index 0 is "None" in the designer list. Changing the index raises
+        ' Index 0 is "Undefined" in the designer list. Changing the index raises
         ' cmbGCS_SelectedIndexChanged, which checks and locks chkSurvey and chkGeopak.
         cmbGCS.SelectedIndex = 0
         TabControl1.SelectedIndex = 0    'set the bridge structures to be selected by default
@@ -212,7 +216,7 @@ Public Class frmNewProject
                 uaAdd = UA.registerUA("CreateNewProject.AddFolders")
             End If
 
-            AddFolders()
+            AddFolders(txtExistPIDFolder.Text)
 
             If uaAdd Is Nothing Then
             Else
@@ -228,12 +232,12 @@ Public Class frmNewProject
     ''' This requires a selected PID folder and a stored ODOTcadd path ending in a backslash. The
     ''' Design folder and the template folders are not tested for existence before copying.
     ''' </summary>
-    Private Sub AddFolders()
+    Private Sub AddFolders(ByVal PIDFolder As String)
 
         'declarations
         Dim stAddfolder As String
 
-        If txtExistPIDFolder.Text = "" Then
+        If PIDFolder = "" Then
             MsgBox("Please select the project PID number folder")
             Exit Sub
         End If
@@ -244,12 +248,9 @@ Public Class frmNewProject
         ' Adding or removing a step changes that total.
         ProgressBar1.PerformStep()
 
-        Dim PIDFolder As String
         Dim DesignFolder As String
         Dim STRMFolder As String
         Dim PCFFolder As String
-
-        PIDFolder = txtExistPIDFolder.Text
 
         Dim st1() As String
         Dim stPID As String
@@ -259,7 +260,7 @@ Public Class frmNewProject
         ' "P:\Data\12345_BRIDGE" gives "12345", and a six-character name such as "000000" gives
         ' "00000". A name shorter than five characters is used whole. A path ending in a backslash
         ' gives an empty last segment and an empty PID.
-        st1 = Split(txtExistPIDFolder.Text, "\")
+        st1 = Split(PIDFolder, "\")
         st2 = UBound(st1)
         stPID = st1(st2)
         stPID = Microsoft.VisualBasic.Left(stPID, 5)
@@ -483,7 +484,7 @@ Public Class frmNewProject
 
         If My.Computer.FileSystem.FileExists(My.Settings.strODOTcadd & "Local\SetRights.bat") = True Then
             Dim stEXE As String
-            Dim Tmp() As String = Split(txtExistPIDFolder.Text, "\")
+            Dim Tmp() As String = Split(PIDFolder, "\")
             Dim d2 As Integer = UBound(Tmp)
 
             stEXE = Tmp(d2)
@@ -502,6 +503,55 @@ Public Class frmNewProject
         ' The progress bar is hidden and reset to 0 so the next run starts from an empty bar.
         ProgressBar1.Visible = False
         ProgressBar1.Value = 0
+
+    End Sub
+
+    ''' <summary>
+    ''' An existing project folder or PCF stops this before anything is made. The project gets its
+    ''' folder, Design\Standards with the two seeds of the chosen GCS and its PCF, and AddFolders
+    ''' then adds the checked disciplines to it.
+    ''' </summary>
+    Private Sub CreateNewProject()
+
+        If txtProjectData.Text = "" Then
+            MsgBox("Please select the Project Data folder")
+            Exit Sub
+        ElseIf txtProjectPCF.Text = "" Then
+            MsgBox("Please select the PCF folder")
+            Exit Sub
+        ElseIf txtPID.Text = "" Then
+            MsgBox("Please enter the PID number")
+            txtPID.Focus()
+            Exit Sub
+        End If
+
+        If checkProjectFolder() = True OrElse checkPCFFile() = True Then
+            Exit Sub
+        End If
+
+        Dim stPID As String
+        Dim stGCS As String
+        Dim stSeedFolder As String
+        Dim tmp() As String
+
+        ' The seeds take the five-character PID that AddFolders reads back from the folder name.
+        stPID = Microsoft.VisualBasic.Left(txtPID.Text, 5)
+        ' The standards hold one pair of seeds for each GCS, named after it with "/" written "-".
+        stGCS = Replace(cmbGCS.Text, "/", "-")
+
+        My.Computer.FileSystem.CreateDirectory(stPIDPath)
+        My.Computer.FileSystem.CopyDirectory(My.Settings.strODOTcadd & "Standards\NORVERIO\ProjectTools\Template\FolderStructure\Design\Standards", stPIDPath & "\Design\Standards", True)
+
+        stSeedFolder = stPIDPath & "\Design\Standards\seed\"
+        FileCopy(My.Settings.strODOTcadd & "Standards\seed\" & stGCS & "_Seed2d.dgn", stSeedFolder & stPID & "_Seed2d.dgn")
+        FileCopy(My.Settings.strODOTcadd & "Standards\seed\" & stGCS & "_Seed3d.dgn", stSeedFolder & stPID & "_Seed3d.dgn")
+
+        'Write the MicroStation PCF, named as checkPCFFile checked it
+        tmp = Split(stPCFPath, "\")
+        My.Computer.FileSystem.WriteAllText(stPCFPath, "_USTN_PROJECTNAME = " & Replace(tmp(UBound(tmp)), ".pcf", "") & vbCrLf & _
+            "_USTN_PROJECTDATA = " & stPIDPath & "\" & vbCrLf, False, System.Text.Encoding.ASCII)
+
+        AddFolders(stPIDPath)
 
     End Sub
 
@@ -529,7 +579,6 @@ Public Class frmNewProject
         'Output: True / False
 
         Dim flExist As Boolean
-        Dim stPIDPath As String
         Dim stCounty As String
 
         ' The trailing * makes this match both "District Wide" and "District Wide No PID". Either
@@ -589,7 +638,6 @@ Public Class frmNewProject
     ''' </summary>
     Private Function checkPCFFile() As Boolean
 
-        Dim stPCFPath As String
         Dim stCounty As String
         Dim flExist As Boolean
 

@@ -548,7 +548,7 @@ Public Class frmNewProject
 
         'Write the MicroStation PCF, named as checkPCFFile checked it
         tmp = Split(stPCFPath, "\")
-        My.Computer.FileSystem.WriteAllText(stPCFPath, "_USTN_PROJECTNAME = " & Replace(tmp(UBound(tmp)), ".pcf", "") & vbCrLf & _
+        My.Computer.FileSystem.WriteAllText(stPCFPath, "_USTN_PROJECTNAME = " & Microsoft.VisualBasic.Left(tmp(UBound(tmp)), Len(tmp(UBound(tmp))) - 4) & vbCrLf & _
             "_USTN_PROJECTDATA = " & stPIDPath & "\" & vbCrLf, False, System.Text.Encoding.ASCII)
 
         AddFolders(stPIDPath)

@@ -9,7 +9,7 @@ Public Class CreateTests
 
     ' The code keeps the create mode's entry retired; its radio button is checked here instead.
     Private Function CreateMode(dialogs As Dialogs, county As String) As frmNewProject
-        Dim form = OpenForm(dialogs)
+        Dim form = OpenForm()
         form.RadioCreate.Checked = True
         form.cmbDistrict.SelectedItem = "06"
         form.cmbCounty.SelectedItem = county

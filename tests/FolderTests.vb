@@ -8,7 +8,7 @@ Public Class FolderTests
     <Fact>
     Public Sub ChoosingTheStandardsFolderRefusesAWrongNameAndSavesTheRightOneWithABackslash()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
             Dim parent = Path.GetDirectoryName(Standards)
 
             dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, parent & "\stubs"), Nothing)
@@ -29,7 +29,7 @@ Public Class FolderTests
         Dim project = Scratch & "\12345"
         Directory.CreateDirectory(Path.Combine(Scratch, "12345", "Design", "Survey"))
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
 
             dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, project))
             form.btnSelectExist.PerformClick()
@@ -51,7 +51,7 @@ Public Class FolderTests
         Directory.CreateDirectory(Path.Combine(design, "Aerial"))
         Directory.CreateDirectory(Path.Combine(design, "Structures", "Wall_01A"))
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
             form.txtExistPIDFolder.Text = Scratch & "\12345_BRIDGE"
             form.chkDrainage.Checked = True
             form.chkGeopak.Checked = True
@@ -84,7 +84,7 @@ Public Class FolderTests
     <Fact>
     Public Sub AddFoldersWithoutAProjectFolderSaysSo()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
 
             form.btnCreate.PerformClick()
 
@@ -96,7 +96,7 @@ Public Class FolderTests
     <Fact>
     Public Sub StructureListNamesBridgesAndWallsRefusesDuplicatesAndRemovesTheSelectedEntry()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
             form.txtExistPIDFolder.Text = Scratch
             form.chkStructures.Checked = True
             Assert.True(form.GroupStructures.Visible)
@@ -138,7 +138,7 @@ Public Class FolderTests
     <Fact>
     Public Sub AllOnChecksEveryBoxAndAllOffKeepsTheLockedOnes()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
             form.RadioCreate.Checked = True
             form.cmbGCS.SelectedIndex = 1
             Assert.False(form.chkSurvey.Enabled)

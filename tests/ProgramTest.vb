@@ -24,14 +24,14 @@ Public MustInherit Class ProgramTest
         Environment.SetEnvironmentVariable("USERDNSDOMAIN", Nothing)
     End Sub
 
-    ''' <summary>Shows the program's main form, as the program starts it, with dialogs answering.</summary>
-    Friend Function OpenForm(dialogs As Dialogs) As frmNewProject
+    ''' <summary>Shows the program's main form as the program starts it; a Dialogs answers what it opens.</summary>
+    Friend Function OpenForm() As frmNewProject
         Dim form = WindowsApplication1.My.MyProject.Forms.frmNewProject
         form.Show()
         Return form
     End Function
 
-    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+    Public Sub Dispose() Implements IDisposable.Dispose
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
             form.Close()
         Next

@@ -6,7 +6,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsTheNoticeFillsTheSavedFoldersAndLandsInAddFoldersMode()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
 
             Assert.StartsWith("Projects should no longer be created", dialogs.Shown(0))
             Assert.Equal(Standards & "\", form.txtODOTcadd.Text)
@@ -38,7 +38,7 @@ Public Class StartTests
     Public Sub StartWithoutTheStandardsFolderClosesWhenTheDialogIsCancelled()
         Settings.strODOTcadd = Path.Combine(Scratch, "gone") & "\"
         Using dialogs As New Dialogs(Nothing, Dialogs.Cancel)
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
 
             Assert.Equal("The ODOTcadd folder location must be specified before using this application", dialogs.Shown(2))
             Assert.True(form.IsDisposed)
@@ -48,7 +48,7 @@ Public Class StartTests
     <Fact>
     Public Sub HelpInstructionsSaysSoWhenTheHelpFileIsMissing()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
             Settings.strODOTcadd = Scratch & "\"
 
             form.InstructionsToolStripMenuItem.PerformClick()
@@ -60,7 +60,7 @@ Public Class StartTests
     <Fact>
     Public Sub HelpAboutShowsTheProgramsVersionAndClosesOnOK()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
 
             form.AboutToolStripMenuItem.PerformClick()
             Dim about = WindowsApplication1.My.MyProject.Forms.AboutBox1
@@ -76,7 +76,7 @@ Public Class StartTests
     <Fact>
     Public Sub OperationAddFoldersResetsTheFormToThatMode()
         Using dialogs As New Dialogs()
-            Dim form = OpenForm(dialogs)
+            Dim form = OpenForm()
             form.RadioCreate.Checked = True
             Assert.Equal("Create New Project", form.btnCreate.Text)
 

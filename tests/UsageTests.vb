@@ -59,11 +59,11 @@ Public Class UsageTests
         Using collector As New Collector(), dialogs As New Dialogs()
             UA.WriteReg(AnalyticsKey, "boolOptIn", "False")
             UA.WriteReg(AnalyticsKey, "TimeStamp", CStr(Now))
-            OpenForm(dialogs).Close()
+            OpenForm().Close()
             Assert.Empty(collector.Hits)
 
             UA.WriteReg(AnalyticsKey, "boolOptIn", "True")
-            OpenForm(dialogs)
+            OpenForm()
             Assert.Equal({"start", "end"}, collector.Hits.Select(Function(hit) hit("sc")))
             For Each hit In collector.Hits
                 Assert.Equal("1", hit("v"))

@@ -148,10 +148,10 @@ Public Class frmNewProject
             If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
                 Dim tmp() As String
                 Dim stFold As String
-                ' Only the last path segment is compared, ignoring case. For example,
+                ' Only the last path segment, after the last '\' or '/', is compared, ignoring case. For example,
                 ' "D:\Work\NorverioCadd" passes. A drive root such as "D:\" splits into "D:" and an
                 ' empty segment, so it fails.
-                tmp = Split(FolderBrowserDialog1.SelectedPath, "\")
+                tmp = Split(Replace(FolderBrowserDialog1.SelectedPath, "/", "\"), "\")
                 stFold = UCase(tmp(UBound(tmp)))
                 If stFold <> "ODOTCADD" Then
                     Dim stMsg As String
@@ -256,11 +256,11 @@ Public Class frmNewProject
         Dim stPID As String
         Dim st2 As Integer
 
-        ' The PID is the first five characters of the last path segment. For example,
+        ' The PID is the first five characters of the last path segment, after the last '\' or '/'. For example,
         ' "P:\Data\12345_BRIDGE" gives "12345", and a six-character name such as "000000" gives
-        ' "00000". A name shorter than five characters is used whole. A path ending in a backslash
+        ' "00000". A name shorter than five characters is used whole. A path ending in a separator
         ' gives an empty last segment and an empty PID.
-        st1 = Split(PIDFolder, "\")
+        st1 = Split(Replace(PIDFolder, "/", "\"), "\")
         st2 = UBound(st1)
         stPID = st1(st2)
         stPID = Microsoft.VisualBasic.Left(stPID, 5)
@@ -484,7 +484,7 @@ Public Class frmNewProject
 
         If My.Computer.FileSystem.FileExists(My.Settings.strODOTcadd & "Local\SetRights.bat") = True Then
             Dim stEXE As String
-            Dim Tmp() As String = Split(PIDFolder, "\")
+            Dim Tmp() As String = Split(Replace(PIDFolder, "/", "\"), "\")
             Dim d2 As Integer = UBound(Tmp)
 
             stEXE = Tmp(d2)
@@ -1501,24 +1501,23 @@ Public Class frmNewProject
         If chkAll.Checked = True Then
             chkAll.Text = "All Off"
 
-            ' Setting Checked = True leaves an Indeterminate box Indeterminate, because Checked
-            ' already reads True for it. Folders marked as existing therefore stay marked, and
-            ' AddFolders still skips them because it only acts on CheckState.Checked.
-            chkAerial.Checked = True
-            chkDrainage.Checked = True
-            chkGeopak.Checked = True
-            chkGeotechnical.Checked = True
-            chkLandscape.Checked = True
-            chkLighting.Checked = True
-            chkMOT.Checked = True
-            chkRoadway.Checked = True
-            chkRW.Checked = True
-            chkSignals.Checked = True
-            chkStandards.Checked = True
-            chkStructures.Checked = True
-            chkSurvey.Checked = True
-            chkTraffic.Checked = True
-            chkUtilities.Checked = True
+            ' An Indeterminate box is left as it is. Folders marked as existing therefore stay
+            ' marked, and AddFolders still skips them because it only acts on CheckState.Checked.
+            If chkAerial.CheckState <> CheckState.Indeterminate Then chkAerial.Checked = True
+            If chkDrainage.CheckState <> CheckState.Indeterminate Then chkDrainage.Checked = True
+            If chkGeopak.CheckState <> CheckState.Indeterminate Then chkGeopak.Checked = True
+            If chkGeotechnical.CheckState <> CheckState.Indeterminate Then chkGeotechnical.Checked = True
+            If chkLandscape.CheckState <> CheckState.Indeterminate Then chkLandscape.Checked = True
+            If chkLighting.CheckState <> CheckState.Indeterminate Then chkLighting.Checked = True
+            If chkMOT.CheckState <> CheckState.Indeterminate Then chkMOT.Checked = True
+            If chkRoadway.CheckState <> CheckState.Indeterminate Then chkRoadway.Checked = True
+            If chkRW.CheckState <> CheckState.Indeterminate Then chkRW.Checked = True
+            If chkSignals.CheckState <> CheckState.Indeterminate Then chkSignals.Checked = True
+            If chkStandards.CheckState <> CheckState.Indeterminate Then chkStandards.Checked = True
+            If chkStructures.CheckState <> CheckState.Indeterminate Then chkStructures.Checked = True
+            If chkSurvey.CheckState <> CheckState.Indeterminate Then chkSurvey.Checked = True
+            If chkTraffic.CheckState <> CheckState.Indeterminate Then chkTraffic.Checked = True
+            If chkUtilities.CheckState <> CheckState.Indeterminate Then chkUtilities.Checked = True
         Else
             ' "All Off" does not clear every box. Geotechnical, Roadway and Standards are put back
             ' to checked. Geopak and Survey stay checked while disabled, for example after
@@ -1596,7 +1595,7 @@ Public Class frmNewProject
 
             Dim tmp() As String
             Dim stFold As String
-            tmp = Split(FolderBrowserDialog1.SelectedPath, "\")
+            tmp = Split(Replace(FolderBrowserDialog1.SelectedPath, "/", "\"), "\")
             stFold = UCase(tmp(UBound(tmp)))
             If stFold <> "ODOTCADD" Then
                 Dim stMsg As String

@@ -11,23 +11,23 @@ Public Class FolderTests
             Dim form = OpenForm()
             Dim parent = Path.GetDirectoryName(Standards)
 
-            dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, parent & "\stubs"), Nothing)
+            dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, parent), Nothing)
             form.btnSelectODOTcadd.PerformClick()
             Assert.Contains("Please select the ODOTcadd folder.", dialogs.Shown.Last())
             Assert.Equal("", form.txtODOTcadd.Text)
             Assert.Equal(Standards & "\", Settings.strODOTcadd)
 
-            dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, parent & "\ODOTcadd"))
+            dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, Standards))
             form.btnSelectODOTcadd.PerformClick()
-            Assert.Equal(parent & "\ODOTcadd\", Settings.strODOTcadd)
-            Assert.Equal(parent & "\ODOTcadd\", form.txtODOTcadd.Text)
+            Assert.Equal(Standards & "\", Settings.strODOTcadd)
+            Assert.Equal(Standards & "\", form.txtODOTcadd.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub ChoosingAProjectFolderLocksTheDisciplinesThatExist()
-        Dim project = Scratch & "\12345"
-        Directory.CreateDirectory(Path.Combine(Scratch, "12345", "Design", "Survey"))
+        Dim project = Path.Combine(Scratch, "12345")
+        Directory.CreateDirectory(Path.Combine(project, "Design", "Survey"))
         Using dialogs As New Dialogs()
             Dim form = OpenForm()
 
@@ -45,14 +45,16 @@ Public Class FolderTests
 
     <Fact>
     Public Sub AddFoldersCopiesTheCheckedDisciplinesAndLeavesExistingOnesAlone()
-        Dim design = Path.Combine(Scratch, "12345_BRIDGE", "Design")
+        Dim project = Path.Combine(Scratch, "12345_BRIDGE")
+        Dim design = Path.Combine(project, "Design")
         Directory.CreateDirectory(Path.Combine(design, "Standards", "seed"))
         File.WriteAllText(Path.Combine(design, "Standards", "seed", "12345_Seed3d.dgn"), "3d seed")
         Directory.CreateDirectory(Path.Combine(design, "Aerial"))
         Directory.CreateDirectory(Path.Combine(design, "Structures", "Wall_01A"))
         Using dialogs As New Dialogs()
             Dim form = OpenForm()
-            form.txtExistPIDFolder.Text = Scratch & "\12345_BRIDGE"
+            dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, project))
+            form.btnSelectExist.PerformClick()
             form.chkDrainage.Checked = True
             form.chkGeopak.Checked = True
             form.chkSurvey.Checked = True
@@ -61,8 +63,8 @@ Public Class FolderTests
 
             form.btnCreate.PerformClick()
 
-            Assert.Equal({"Folder already exists. Folder not created: " & Scratch & "\12345_BRIDGE\Design\Structures\Wall_01A", "Process complete."},
-                         dialogs.Shown.Skip(1))
+            Assert.Equal({"Folder already exists. Folder not created: " & project & "\Design\Structures\Wall_01A", "Process complete."},
+                         dialogs.Shown.Skip(2))
             Assert.Empty(Directory.GetFiles(Path.Combine(design, "Aerial")))
             Assert.Empty(Directory.GetFiles(Path.Combine(design, "Structures", "Wall_01A")))
             Assert.True(File.Exists(Path.Combine(design, "Drainage", "placeholder.txt")))
@@ -132,6 +134,29 @@ Public Class FolderTests
 
             form.chkStructures.Checked = False
             Assert.False(form.GroupStructures.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AllOnLeavesAnExistingDisciplineLockedAndAddFoldersKeepsItsFiles()
+        Dim project = Path.Combine(Scratch, "12345_ROAD")
+        Dim drainage = Path.Combine(project, "Design", "Drainage")
+        Directory.CreateDirectory(drainage)
+        File.WriteAllText(Path.Combine(drainage, "placeholder.txt"), "the user's")
+        Using dialogs As New Dialogs()
+            Dim form = OpenForm()
+            dialogs.Enqueue(Dialogs.Pick(form.FolderBrowserDialog1, project))
+            form.btnSelectExist.PerformClick()
+
+            form.chkAll.Checked = True
+            Assert.Equal(CheckState.Indeterminate, form.chkDrainage.CheckState)
+            Assert.Equal(CheckState.Checked, form.chkAerial.CheckState)
+
+            form.btnCreate.PerformClick()
+            Assert.Equal("Process complete.", dialogs.Shown.Last())
+            Assert.Equal({"placeholder.txt"}, Directory.GetFiles(drainage).Select(AddressOf Path.GetFileName))
+            Assert.Equal("the user's", File.ReadAllText(Path.Combine(drainage, "placeholder.txt")))
+            Assert.True(File.Exists(Path.Combine(project, "Design", "Aerial", "placeholder.txt")))
         End Using
     End Sub
 

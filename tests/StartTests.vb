@@ -24,13 +24,13 @@ Public Class StartTests
         Settings.strODOTcadd = Path.Combine(Scratch, "gone") & "\"
         Dim form = WindowsApplication1.My.MyProject.Forms.frmNewProject
         Dim parent = Path.GetDirectoryName(Standards)
-        Using dialogs As New Dialogs(Nothing, Dialogs.Pick(form.FolderBrowserDialog1, Scratch & "\Standards"), Nothing,
-                                     Dialogs.Pick(form.FolderBrowserDialog1, parent & "\odotcadd"))
+        Using dialogs As New Dialogs(Nothing, Dialogs.Pick(form.FolderBrowserDialog1, Path.Combine(Scratch, "Standards")), Nothing,
+                                     Dialogs.Pick(form.FolderBrowserDialog1, Path.Combine(parent, "odotcadd")))
             form.Show()
 
             Assert.Contains("Please select the ODOTcadd folder.", dialogs.Shown(2))
-            Assert.Equal(parent & "\odotcadd\", Settings.strODOTcadd)
-            Assert.Equal(parent & "\odotcadd\", form.txtODOTcadd.Text)
+            Assert.Equal(Path.Combine(parent, "odotcadd") & "\", Settings.strODOTcadd)
+            Assert.Equal(Path.Combine(parent, "odotcadd") & "\", form.txtODOTcadd.Text)
         End Using
     End Sub
 

@@ -393,6 +393,14 @@ Public Class frmNewProject
             chkSignals.Enabled = False
         End If
 
+        If chkStandards.CheckState = CheckState.Checked Then
+            DesignSub = "Standards"
+            stAddfolder = My.Settings.strODOTcadd & "Standards\NORVERIO\ProjectTools\Template\FolderStructure\Design\Standards"
+            My.Computer.FileSystem.CopyDirectory(stAddfolder, DesignFolder & "\" & DesignSub, True)
+            chkStandards.CheckState = CheckState.Indeterminate
+            chkStandards.Enabled = False
+        End If
+
         ProgressBar1.PerformStep()
 
         'Create the structures folder if any of the structures checkboxes are selected
@@ -541,6 +549,8 @@ Public Class frmNewProject
 
         My.Computer.FileSystem.CreateDirectory(stPIDPath)
         My.Computer.FileSystem.CopyDirectory(My.Settings.strODOTcadd & "Standards\NORVERIO\ProjectTools\Template\FolderStructure\Design\Standards", stPIDPath & "\Design\Standards", True)
+        ' Done here, with the seeds: AddFolders does not copy it again.
+        chkStandards.CheckState = CheckState.Indeterminate
 
         stSeedFolder = stPIDPath & "\Design\Standards\seed\"
         FileCopy(My.Settings.strODOTcadd & "Standards\seed\" & stGCS & "_Seed2d.dgn", stSeedFolder & stPID & "_Seed2d.dgn")

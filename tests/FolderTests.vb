@@ -157,6 +157,7 @@ Public Class FolderTests
             Assert.Equal({"placeholder.txt"}, Directory.GetFiles(drainage).Select(AddressOf Path.GetFileName))
             Assert.Equal("the user's", File.ReadAllText(Path.Combine(drainage, "placeholder.txt")))
             Assert.True(File.Exists(Path.Combine(project, "Design", "Aerial", "placeholder.txt")))
+            Assert.True(File.Exists(Path.Combine(project, "Design", "Standards", "seed", "placeholder.txt")))
         End Using
     End Sub
 

@@ -187,8 +187,8 @@ Public Class frmNewProject
     ''' The On Error Resume Next above also covers AddFolders, which has no handler of its own. An
     ''' error anywhere inside it, such as a missing template folder or a failed copy, ends
     ''' AddFolders at that point and execution resumes here after the call. The remaining
-    ''' disciplines are skipped, no "Process complete." message appears, and the progress bar stays
-    ''' visible.
+    ''' disciplines are skipped and no "Process complete." message appears; the progress bar, still
+    ''' visible then, tells of it at the end, where a message says so and the bar is hidden.
     ''' </summary>
     Private Sub btnCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCreate.Click
         On Error Resume Next
@@ -224,6 +224,11 @@ Public Class frmNewProject
                 uaAdd.tearDown()
                 uaAdd = Nothing
             End If
+        End If
+        If ProgressBar1.Visible = True Then
+            MsgBox("Process not complete.")
+            ProgressBar1.Visible = False
+            ProgressBar1.Value = 0
         End If
         On Error GoTo 0
     End Sub

@@ -51,7 +51,7 @@ Module UA
     ''' returns "".
     ''' </summary>
     Public Function WriteReg(sKey As String, strValueName As String, strValue As String) As String
-        My.Computer.Registry.CurrentUser.CreateSubKey(sKey)
+        My.Computer.Registry.CurrentUser.CreateSubKey(sKey).Close()
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\" + sKey, strValueName, strValue)
 
         Return ""
@@ -80,6 +80,7 @@ Module UA
 
         Dim dialog As New frmGA
         dialog.ShowDialog(frmNewProject)
+        dialog.Dispose()
 
         If tempValue = "6" Then
             output = "6"

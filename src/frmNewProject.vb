@@ -39,7 +39,7 @@ Public Class frmNewProject
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmNewProject_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         MessageBox.Show("Projects should no longer be created for the ODOTcadd standards (Microstation SS4-10/PowerGEOPAK SS4-10). Please use the Create WorkSet app from the SOLRIMEX CONNECT Workspace!!!")
 
@@ -174,7 +174,7 @@ Public Class frmNewProject
             Else
                 MsgBox("The ODOTcadd folder location must be specified before using this application")
                 ' The form closes from inside the search, and the function still returns True, so
-                ' Form1_Load does not ask a second time.
+                ' frmNewProject_Load does not ask a second time.
                 Me.Close()
             End If
         End If
@@ -570,7 +570,7 @@ Public Class frmNewProject
 
     End Sub
 
-    Private Sub btnPCFSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectPCF.Click
+    Private Sub btnSelectPCF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectPCF.Click
         FolderBrowserDialog1.Description = "Select MicroStation PCF File Location"
         FolderBrowserDialog1.ShowNewFolderButton = True
 
@@ -900,7 +900,7 @@ Public Class frmNewProject
 
 
     ''' <summary>
-    ''' This runs on every GCS change, including the one made by Form1_Load and those made by
+    ''' This runs on every GCS change, including the one made by frmNewProject_Load and those made by
     ''' cmbCounty_SelectedIndexChanged. Survey and Geopak end up checked and disabled.
     ''' </summary>
     Private Sub cmbGCS_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbGCS.SelectedIndexChanged
@@ -1289,7 +1289,7 @@ Public Class frmNewProject
     ''' district-wide entries. SelectedIndex = 0 raises cmbCounty_SelectedIndexChanged, so the GCS
     ''' follows the first county.
     ''' </summary>
-    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDistrict.SelectedIndexChanged
+    Private Sub cmbDistrict_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDistrict.SelectedIndexChanged
 
         If cmbDistrict.Text = "01" Then
 

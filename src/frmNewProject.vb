@@ -66,12 +66,12 @@ Public Class frmNewProject
         'set the ODOTcadd folder location
         If My.Settings.strODOTcadd <> "" Then
             If Not My.Computer.FileSystem.DirectoryExists(My.Settings.strODOTcadd) Then
-                Dim flFind4 As Boolean
+                Dim flOkay As Boolean
                 ' getODOTcadd returns False only when a folder with the wrong name was picked.
                 ' This allows one retry; after a second wrong pick no further retry is made.
-                flFind4 = getODOTcadd()
-                If flFind4 = False Then
-                    flFind4 = getODOTcadd()
+                flOkay = getODOTcadd()
+                If flOkay = False Then
+                    flOkay = getODOTcadd()
                 End If
             Else
                 txtODOTcadd.Text = My.Settings.strODOTcadd
@@ -255,19 +255,17 @@ Public Class frmNewProject
 
         Dim DesignFolder As String
         Dim STRMFolder As String
-        Dim PCFFolder As String
+        Dim StructureFolder As String
 
-        Dim st1() As String
+        Dim stParts() As String
         Dim stPID As String
-        Dim st2 As Integer
 
         ' The PID is the first five characters of the last path segment, after the last '\' or '/'. For example,
         ' "P:\Data\12345_BRIDGE" gives "12345", and a six-character name such as "000000" gives
         ' "00000". A name shorter than five characters is used whole. A path ending in a separator
         ' gives an empty last segment and an empty PID.
-        st1 = Split(Replace(PIDFolder, "/", "\"), "\")
-        st2 = UBound(st1)
-        stPID = st1(st2)
+        stParts = Split(Replace(PIDFolder, "/", "\"), "\")
+        stPID = stParts(UBound(stParts))
         stPID = Microsoft.VisualBasic.Left(stPID, 5)
 
 
@@ -419,16 +417,16 @@ Public Class frmNewProject
             If lstFolders.Items.Count > 0 Then
                 For N As Integer = 0 To lstFolders.Items.Count - 1
                     'Add Structure Folder
-                    PCFFolder = DesignFolder & "\Structures\" & lstFolders.Items(N)
+                    StructureFolder = DesignFolder & "\Structures\" & lstFolders.Items(N)
                     ' An existing entry is reported and skipped, so its files are never
                     ' overwritten. The next entry is still processed.
-                    If My.Computer.FileSystem.DirectoryExists(PCFFolder) = True Then
-                        MsgBox("Folder already exists. Folder not created: " & PCFFolder)
+                    If My.Computer.FileSystem.DirectoryExists(StructureFolder) = True Then
+                        MsgBox("Folder already exists. Folder not created: " & StructureFolder)
                     Else
-                        MkDir(PCFFolder)
+                        MkDir(StructureFolder)
                         Dim CopyCADDSource As String
                         CopyCADDSource = My.Settings.strODOTcadd & "Standards\NORVERIO\ProjectTools\Template\FolderStructure\Design\Structures"
-                        My.Computer.FileSystem.CopyDirectory(CopyCADDSource, PCFFolder, True)
+                        My.Computer.FileSystem.CopyDirectory(CopyCADDSource, StructureFolder, True)
                     End If
                 Next N
 
@@ -496,22 +494,18 @@ Public Class frmNewProject
         ProgressBar1.PerformStep()
 
         If My.Computer.FileSystem.FileExists(My.Settings.strODOTcadd & "Local\SetRights.bat") = True Then
-            Dim stEXE As String
+            Dim stFolderName As String
             Dim Tmp() As String = Split(Replace(PIDFolder, "/", "\"), "\")
-            Dim d2 As Integer = UBound(Tmp)
 
-            stEXE = Tmp(d2)
+            stFolderName = Tmp(UBound(Tmp))
 
             ' Process.Start does not wait for the script. The completion message below can appear
             ' while SetRights.bat is still running. The argument is the whole folder name, not the
             ' five-character PID.
-            Process.Start(My.Settings.strODOTcadd & "Local\SetRights.bat ", stEXE)
+            Process.Start(My.Settings.strODOTcadd & "Local\SetRights.bat ", stFolderName)
         End If
 
-        Dim stComplete As String
-        stComplete = "Process complete."
-
-        MsgBox(stComplete)
+        MsgBox("Process complete.")
 
         ' The progress bar is hidden and reset to 0 so the next run starts from an empty bar.
         ProgressBar1.Visible = False

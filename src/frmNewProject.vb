@@ -1485,7 +1485,7 @@ Public Class frmNewProject
     End Sub
 
     ''' <summary>
-    ''' Validation waits until five characters are typed. Shorter text, including the clear at 1265,
+    ''' Validation waits until five characters are typed. Shorter text, including an emptied box,
     ''' leaves GroupDesign as it is. IsNumeric also accepts a decimal point or sign, so "12.34"
     ''' passes.
     ''' </summary>

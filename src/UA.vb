@@ -61,13 +61,13 @@ Module UA
     ''' A missing key or value yields "", which matches neither "True" nor "False".
     ''' </summary>
     Public Function GetReg(sKey As String, strValueName As String) As String
-        Dim test As String = ""
+        Dim strValue As String = ""
 
         If My.Computer.Registry.GetValue("HKEY_CURRENT_USER\" + sKey, strValueName, Nothing) Is Nothing Then
         Else
-            test = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\" + sKey, strValueName, Nothing))
+            strValue = CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\" + sKey, strValueName, Nothing))
         End If
-        Return test
+        Return strValue
     End Function
 
     ''' <summary>
@@ -175,7 +175,7 @@ Module UA
         On Error GoTo err_handler
 
         ' ASCIIEncoding turns each non-ASCII character into "?" before hashing.
-        Dim objUTF8 As New System.Text.ASCIIEncoding()
+        Dim objASCII As New System.Text.ASCIIEncoding()
         Dim objHMACSHA1 As New System.Security.Cryptography.HMACSHA1
         Dim myKey() As Byte
         Dim myKeyString As String
@@ -187,12 +187,12 @@ Module UA
         myKeyString = Replace(myKeyString, "_", "/")
         myKey = UA.decodeBase64(myKeyString)
         objHMACSHA1.Key = myKey
-        HashValue = objHMACSHA1.ComputeHash(objUTF8.GetBytes(str))
+        HashValue = objHMACSHA1.ComputeHash(objASCII.GetBytes(str))
 
         myKeyString = tob64(HashValue)
         myKeyString = Replace(myKeyString, "+", "-")
         encryptSha1 = Replace(myKeyString, "/", "_")
-        objUTF8 = Nothing
+        objASCII = Nothing
         objHMACSHA1 = Nothing
 
         Exit Function

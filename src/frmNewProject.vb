@@ -495,9 +495,9 @@ Public Class frmNewProject
 
         If My.Computer.FileSystem.FileExists(My.Settings.strODOTcadd & "Local\SetRights.bat") = True Then
             Dim stFolderName As String
-            Dim Tmp() As String = Split(Replace(PIDFolder, "/", "\"), "\")
 
-            stFolderName = Tmp(UBound(Tmp))
+            ' The same last segment that the PID was read from above.
+            stFolderName = stParts(UBound(stParts))
 
             ' Process.Start does not wait for the script. The completion message below can appear
             ' while SetRights.bat is still running. The argument is the whole folder name, not the
